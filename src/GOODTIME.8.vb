@@ -102,7 +102,7 @@ Partial Public Class GOODTIME
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
-            ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < 99991231 Then
+            ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY <= 99991231 Then
                 RISULT = RISPARZ2
             End If
             If RISULT = 0 Then lblGS.Text = "SAMEDI"

@@ -150,7 +150,7 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
-            ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < 99991231 Then
+            ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY <= 99991231 Then
                 RISULT = RISPARZ2
             End If
             'ora siamo pronti ad attribuire i 7 giorni della settimana

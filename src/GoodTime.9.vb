@@ -114,7 +114,7 @@ Partial Public Class GOODTIME
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             Exit Sub
-        ElseIf (YYEAR * 10000 + MMONTH * 100 + DDAY) < 99991231 Then
+        ElseIf (YYEAR * 10000 + MMONTH * 100 + DDAY) <= 99991231 Then
             RISULT = RISPARZ2
         End If
 

@@ -20,4 +20,73 @@ Partial Class frmAbout
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents lblLink As System.Windows.Forms.LinkLabel
     Friend WithEvents LabelDM As System.Windows.Forms.Label
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+        Me.LabelDM = New System.Windows.Forms.Label()
+        Me.lblLink = New System.Windows.Forms.LinkLabel()
+        Me.LinkEmail = New System.Windows.Forms.LinkLabel()
+        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnAboutOK = New System.Windows.Forms.Button()
+        Me.SuspendLayout()
+        '
+        'LabelDM
+        '
+        Me.LabelDM.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LabelDM.Location = New System.Drawing.Point(8, 16)
+        Me.LabelDM.Name = "LabelDM"
+        Me.LabelDM.Size = New System.Drawing.Size(72, 32)
+        Me.LabelDM.TabIndex = 0
+        Me.LabelDM.Text = "GoodTime!"
+        '
+        'lblLink
+        '
+        Me.lblLink.Location = New System.Drawing.Point(88, 208)
+        Me.lblLink.Name = "lblLink"
+        Me.lblLink.Size = New System.Drawing.Size(280, 16)
+        Me.lblLink.TabIndex = 1
+        Me.lblLink.TabStop = True
+        Me.lblLink.Text = "www.sitehost.example"
+        '
+        'LinkEmail
+        '
+        Me.LinkEmail.Location = New System.Drawing.Point(88, 228)
+        Me.LinkEmail.Name = "LinkEmail"
+        Me.LinkEmail.Size = New System.Drawing.Size(280, 16)
+        Me.LinkEmail.TabIndex = 2
+        Me.LinkEmail.TabStop = True
+        Me.LinkEmail.Text = "info@sitehost.example"
+        '
+        'Button1
+        '
+        Me.Button1.Location = New System.Drawing.Point(88, 256)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(88, 24)
+        Me.Button1.TabIndex = 3
+        Me.Button1.Text = "Clock..."
+        '
+        'btnAboutOK
+        '
+        Me.btnAboutOK.Location = New System.Drawing.Point(280, 256)
+        Me.btnAboutOK.Name = "btnAboutOK"
+        Me.btnAboutOK.Size = New System.Drawing.Size(88, 24)
+        Me.btnAboutOK.TabIndex = 4
+        Me.btnAboutOK.Text = "OK"
+        '
+        'frmAbout
+        '
+        Me.AcceptButton = Me.btnAboutOK
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.ClientSize = New System.Drawing.Size(376, 292)
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnAboutOK, Me.Button1, Me.LinkEmail, Me.lblLink, Me.LabelDM})
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "frmAbout"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "About GoodTime!"
+        Me.ResumeLayout(False)
+
+    End Sub
 End Class

@@ -1,0 +1,48 @@
+Public Class AboutTests
+    Implements IDisposable
+
+    Private ReadOnly form As GOODTIME = Window.Open()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheTextOfTheCheckedLanguageAndOkCloses()
+        Dim texts As New List(Of String)
+        Dim results As New List(Of DialogResult)
+        Dim read = Sub(dialog As Form)
+                       Dim about = DirectCast(dialog, frmAbout)
+                       ' The text is the label that mnuAbout_Click adds beside the dialog's own controls.
+                       texts.Add(about.Controls.OfType(Of Label).Single(Function(l) Not TypeOf l Is LinkLabel AndAlso l IsNot about.LabelDM).Text)
+                       about.btnAboutOK.PerformClick()
+                       results.Add(about.DialogResult)
+                   End Sub
+
+        Dialogs.WithDialogs(Sub() form.mnuAbout.PerformClick(), read)
+        Window.Find(form, "1", "1", "2000")
+        form.mnuIT.PerformClick()
+        Dialogs.WithDialogs(Sub() form.mnuAbout.PerformClick(), read)
+
+        Assert.StartsWith("GoodTime! is a freeware software", texts(0))
+        Assert.StartsWith("GoodTime! è un programma freeware", texts(1))
+        Assert.Equal({DialogResult.OK, DialogResult.OK}, results.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub ClockButtonOpensTheClockWindow()
+        Dim clock As Form1 = Nothing
+        Dim parts As New List(Of Control)
+
+        Dialogs.WithDialogs(Sub() form.mnuAbout.PerformClick(),
+                            Sub(about) DirectCast(about, frmAbout).Button1.PerformClick(),
+                            Sub(shown)
+                                clock = DirectCast(shown, Form1)
+                                parts.AddRange(shown.Controls.Cast(Of Control))
+                            End Sub)
+
+        Assert.NotNull(clock)
+        Assert.Equal(New Control() {clock.PictureBox1, clock.Label1}, parts)
+    End Sub
+
+End Class
