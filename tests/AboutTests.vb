@@ -1,11 +1,5 @@
 Public Class AboutTests
-    Implements IDisposable
-
-    Private ReadOnly form As GOODTIME = Window.Open()
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        form.Dispose()
-    End Sub
+    Inherits WindowTest
 
     <Fact>
     Public Sub AboutShowsTheTextOfTheCheckedLanguageAndOkCloses()

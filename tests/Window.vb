@@ -35,3 +35,15 @@ Friend Module Window
     End Function
 
 End Module
+
+''' <summary>Gives each test a main window of its own, closed after the test.</summary>
+Public MustInherit Class WindowTest
+    Implements IDisposable
+
+    Protected ReadOnly form As GOODTIME = Window.Open()
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Dispose()
+    End Sub
+
+End Class
