@@ -14,6 +14,7 @@ Public Class AboutTests
                    End Sub
 
         Dialogs.WithDialogs(Sub() form.mnuAbout.PerformClick(), read)
+        ' A language switch rereads the typed date, so one is typed first to keep its message away.
         Window.Find(form, "1", "1", "2000")
         form.mnuIT.PerformClick()
         Dialogs.WithDialogs(Sub() form.mnuAbout.PerformClick(), read)
@@ -35,7 +36,6 @@ Public Class AboutTests
                                 parts.AddRange(shown.Controls.Cast(Of Control))
                             End Sub)
 
-        Assert.NotNull(clock)
         Assert.Equal(New Control() {clock.PictureBox1, clock.Label1}, parts)
     End Sub
 

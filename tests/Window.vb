@@ -29,7 +29,7 @@ Friend Module Window
         Return String.Join(" ", cells)
     End Function
 
-    ''' <summary>The numbers first to last with no blank between them: "1 2 ... n".</summary>
+    ''' <summary>The days first to last as Grid shows them with no blank cell between: "1 2 ... n".</summary>
     Friend Function Days(ByVal first As Integer, ByVal last As Integer) As String
         Return String.Join(" ", Enumerable.Range(first, last - first + 1))
     End Function
