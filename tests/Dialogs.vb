@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Closes the modal windows that a click opens, so a test can go on past MsgBox and ShowDialog.
 ''' </summary>
