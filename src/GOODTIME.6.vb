@@ -32,7 +32,7 @@ Partial Public Class GOODTIME
 
         ' A failed conversion jumps to L0. The normal path also falls through to L0, where
         ' Err.Number is 0, so no message is shown then. Only error 13 (type mismatch, such as
-        ' letters in a box) gets the message.
+        ' letters in a box) and error 6 (overflow) get the message.
         On Error GoTo L0
 
         ' Short conversion limits the year to 32767.
@@ -41,15 +41,16 @@ Partial Public Class GOODTIME
         DDAY = CType(GGG.Text, Short)
 
         ' Rejects a zero or negative field, a month above 12, day 32 and above in 31-day months,
-        ' and day 31 in 30-day months. For February it uses the Gregorian century rule for every
-        ' year.
-        If YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or _
+        ' and day 31 in 30-day months. For February it uses the Gregorian century rule from 1583
+        ' on; before that every century year is leap, as in the Julian calendar.
+        If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or _
            (MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 _
            Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31 Or _
            (MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30 Or _
             MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29 Or _
             MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28 Or _
-            MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28 Then
+            MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28 Or _
+            MMONTH = 2 And DDAY > 29 Then
 
             ' The Else branch is skipped, so the grid and labels keep the values of the last
             ' accepted date.
@@ -165,6 +166,7 @@ Partial Public Class GOODTIME
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
 
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY <= 99991231 Then
 
@@ -714,7 +716,7 @@ Partial Public Class GOODTIME
 
         End If
 
-L0:     If Err.Number = 13 Then
+L0:     If Err.Number = 13 Or Err.Number = 6 Then
 
             MsgBox("Gib ein gültiges Datum ein!", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0

@@ -27,8 +27,9 @@ Partial Public Class GOODTIME
         MMONTH = MMM.Text
         DDAY = GGG.Text
         ' This rejects a month outside 1 to 12 and a day beyond the month's length. The February
-        ' limit follows the 4/100/400 rule for every year.
-        If YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28) Then
+        ' limit follows the 4/100/400 rule from 1583 on, and the Julian every-fourth-year rule
+        ' before.
+        If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And DDAY > 29) Then
             MsgBox("Insertas una fecha válida.", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -102,6 +103,7 @@ Partial Public Class GOODTIME
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY <= 99991231 Then
                 RISULT = RISPARZ2
             End If
@@ -374,7 +376,7 @@ Partial Public Class GOODTIME
 ' A successful run also falls through to this label. Err.Number is 0 then, so the message appears
 ' only after a text-to-number conversion has failed.
 ErrHandler:
-        If Err.Number = 13 Then
+        If Err.Number = 13 Or Err.Number = 6 Then
             MsgBox("Insertas una fecha válida.", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)

@@ -36,13 +36,13 @@ Partial Public Class GOODTIME
         DDAY = GGG.Text
         ' This rejects a year below 1, a month outside 1..12 and a day past the month's length.
         ' February 29 passes only when the year passes the February tests here.
-        If YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or _
+        If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or _
             (((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or _
             ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or _
             (MMONTH = 2 And DDAY > 29) Or _
             (MMONTH = 2 And YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0 And DDAY > 29) Or _
             (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or _
-            (MMONTH = 2 And YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0 And DDAY > 28)) Then
+            (MMONTH = 2 And YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0 And YYEAR > 1582 And DDAY > 28)) Then
             MsgBox("Tape une date valide!", 48)
             ' Selecting the day text lets the user type straight over it.
             GGG.SelectionStart = 0
@@ -102,6 +102,7 @@ Partial Public Class GOODTIME
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY <= 99991231 Then
                 RISULT = RISPARZ2
             End If
@@ -423,9 +424,9 @@ Partial Public Class GOODTIME
             lblSantaPasqua.Text = DayD & " " & MeseD
         End If
 ' Normal flow also reaches this label, with Err.Number at 0, so nothing is shown. Only a type
-' mismatch (13) brings up the message.
+' mismatch (13) or an overflow (6) brings up the message.
 L0:
-        If Err.Number = 13 Then
+        If Err.Number = 13 Or Err.Number = 6 Then
             MsgBox("Tape une date valide!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)

@@ -10,8 +10,9 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
     Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
         ' SiMLN stays True; the Easter captions compare each menu's Checked state against it.
         Dim SiMLN As Boolean = True
-        ' Errors from here on jump to FINE. CShort raises error 13 for empty or non-numeric text,
-        ' which FINE reports. Decimal text is rounded, so a day typed as 3.6 becomes 4.
+        ' Errors from here on jump to FINE. CShort raises error 13 for empty or non-numeric text
+        ' and error 6 for a number past the Short range, which FINE reports. Decimal text is
+        ' rounded, so a day typed as 3.6 becomes 4.
         On Error GoTo FINE
         'Inizio giusto
 
@@ -20,38 +21,38 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
         DDAY = CShort(GGG.Text)
         ' The six branches repeat one date test and differ only in their message, so a change to
         ' the rule must go into every copy. February allows day 29 only when the year divides by
-        ' 400, or by 4 but not by 100.
-        If mnuIT.Checked = True And (YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29)) Then
+        ' 400, or by 4 but not by 100, or is a century year before 1583 (Julian).
+        If mnuIT.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
             MsgBox("Devi inserire una data valida!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
-        ElseIf mnuEN.Checked = True And (YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29)) Then
+        ElseIf mnuEN.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
             MsgBox("Insert a valid date!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
-        ElseIf mnuDE.Checked = True And (YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29)) Then
+        ElseIf mnuDE.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
             MsgBox("Gib ein gültiges Datum ein!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
-        ElseIf mnuES.Checked = True And (YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29)) Then
+        ElseIf mnuES.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
             MsgBox("Insertas una fecha válida.", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
-        ElseIf mnuFR.Checked = True And (YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29)) Then
+        ElseIf mnuFR.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
             MsgBox("Tape une date valide!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
-        ElseIf mnuPO.Checked = True And (YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29)) Then
+        ElseIf mnuPO.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
             MsgBox("Insere uma data válida!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -125,31 +126,37 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuEN.Checked = True Then
                 MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", 48)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuDE.Checked = True Then
                 MsgBox("Wegen der Gregorianischen Reform des Kalenders, existieren nicht die Tage, die nach dem Datum 04/10/1582 folgen und diejenigen, die vor dem Datum 15/10/1582 sind. Gib ein anderes Datum ein!", 48)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuES.Checked = True Then
                 MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", 48)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuFR.Checked = True Then
                 MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", 48)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuPO.Checked = True Then
                 MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", 48)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY <= 99991231 Then
                 RISULT = RISPARZ2
             End If
@@ -706,10 +713,10 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
         MMM.SelectionLength = Len(MMM.Text)
         AAA.SelectionStart = 0
         AAA.SelectionLength = Len(AAA.Text)
-' FINE is also reached after a normal run, with Err.Number 0. Only error 13 gets a message and a
-' selection reset here; any other number matches no branch.
+' FINE is also reached after a normal run, with Err.Number 0. Only errors 13 and 6 get a message
+' and a selection reset here; any other number matches no branch.
 FINE:
-        If Err.Number = 13 And mnuIT.Checked = True Then
+        If (Err.Number = 13 Or Err.Number = 6) And mnuIT.Checked = True Then
             MsgBox("Inserisci una data valida!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -719,7 +726,7 @@ FINE:
             AAA.SelectionStart = 0
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
-        ElseIf Err.Number = 13 And mnuEN.Checked = True Then
+        ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuEN.Checked = True Then
             MsgBox("Insert a valid date!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -729,7 +736,7 @@ FINE:
             AAA.SelectionStart = 0
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
-        ElseIf Err.Number = 13 And mnuDE.Checked = True Then
+        ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuDE.Checked = True Then
             MsgBox("Gib ein gültiges Datum ein!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -739,7 +746,7 @@ FINE:
             AAA.SelectionStart = 0
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
-        ElseIf Err.Number = 13 And mnuES.Checked = True Then
+        ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuES.Checked = True Then
             MsgBox("¡Inserte una fecha válida!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -749,7 +756,7 @@ FINE:
             AAA.SelectionStart = 0
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
-        ElseIf Err.Number = 13 And mnuFR.Checked = True Then
+        ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuFR.Checked = True Then
             MsgBox("Tape une date valide!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -759,7 +766,7 @@ FINE:
             AAA.SelectionStart = 0
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
-        ElseIf Err.Number = 13 And mnuPO.Checked = True Then
+        ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuPO.Checked = True Then
             MsgBox("Insere uma data válida!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)

@@ -103,5 +103,6 @@ Partial Public Class GOODTIME
 		' dialog closes.
 		frm.Controls.Add(lbl)
 		frm.ShowDialog()
+		frm.Dispose()
 	End Sub
 End Class

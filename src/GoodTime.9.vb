@@ -30,13 +30,13 @@ Partial Public Class GOODTIME
         ' The handler is set only after the captions, so the language switch stands even when the
         ' date text cannot be parsed.
         On Error GoTo ErrHandler
-        ' Non-numeric text raises error 13, which the handler below reports. A number outside the
-        ' Short range raises a different error and reaches the handler without a message.
+        ' Non-numeric text raises error 13 and a number outside the Short range error 6, which the
+        ' handler below reports.
         YYEAR = CShort(AAA.Text)
         MMONTH = CShort(MMM.Text)
         DDAY = CShort(GGG.Text)
 
-        If YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28) Then
+        If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And DDAY > 29) Then
             MsgBox("Insere uma data válida!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -418,7 +418,7 @@ Partial Public Class GOODTIME
 ' A successful run also falls through to this label, but then Err.Number is 0 and nothing is
 ' shown.
 ErrHandler:  'Error has occurred.
-        If Err.Number = 13 Then
+        If Err.Number = 13 Or Err.Number = 6 Then
             MsgBox("Insere uma data válida!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)

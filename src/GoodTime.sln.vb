@@ -39,14 +39,14 @@ Partial Public Class GOODTIME
         DDAY = CShort(GGG.Text)
 
         ' February 29 passes only when the year is divisible by 4 but not by 100, or is divisible
-        ' by 400. VB's And binds tighter than Or, so each month group pairs with its own day
-        ' limit.
-        If YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or _
+        ' by 400, or is a century year before 1583. VB's And binds tighter than Or, so each month
+        ' group pairs with its own day limit.
+        If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or _
         ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or _
          MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11)) _
          And DDAY > 30 Or (MMONTH = 2 And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29)) _
          Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or _
-         (MMONTH = 2 And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28)) Or _
+         (MMONTH = 2 And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28)) Or _
          (MMONTH = 2 And DDAY > 29) Then
             MsgBox("Inserisci una data valida!", 48)
             GGG.SelectionStart = 0
@@ -106,6 +106,7 @@ Partial Public Class GOODTIME
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY <= 99991231 Then
                 RISULT = RISPARZ2
             End If
@@ -440,9 +441,9 @@ Partial Public Class GOODTIME
         End If
 FINE:
         ' FINE is also reached after a normal run, when Err.Number is 0. Only 13, a type mismatch
-        ' from non-numeric text, shows the message and selects all three fields. Any other error
-        ' ends the handler without a message.
-        If Err.Number = 13 Then
+        ' from non-numeric text, and 6, an overflow, show the message and select all three fields.
+        ' Any other error ends the handler without a message.
+        If Err.Number = 13 Or Err.Number = 6 Then
             MsgBox("Inserisci una data valida!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)

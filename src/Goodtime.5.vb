@@ -35,7 +35,7 @@ Partial Public Class GOODTIME
         MMONTH = MMM.Text
         DDAY = GGG.Text
         ' Month must be 1-12, and the day must be at least 1 and within the month's length.
-        If YYEAR < 1 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or ((MMONTH = 2) And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29)) Or ((MMONTH = 2) And (YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0) And DDAY > 28) Or ((MMONTH = 2) And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And DDAY > 28)) Then
+        If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or ((MMONTH = 2) And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29)) Or ((MMONTH = 2) And (YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0) And DDAY > 28) Or ((MMONTH = 2) And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28)) Or ((MMONTH = 2) And DDAY > 29) Then
             MsgBox("Insert a valid date!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -108,6 +108,7 @@ Partial Public Class GOODTIME
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
+                Exit Sub
             ElseIf (YYEAR * 10000 + MMONTH * 100 + DDAY) <= 99991231 Then
                 RISULT = RISPARZ2
             End If
@@ -415,10 +416,10 @@ Partial Public Class GOODTIME
             lblSantaPasqua.Text = DayD & " " & MeseD
 
         End If
-' In normal flow control reaches L0 with Err.Number 0, so this block is skipped. Other error
-' numbers also reach here, with no message.
+' In normal flow control reaches L0 with Err.Number 0, so this block is skipped. Error numbers
+' other than 13 and 6 also reach here, with no message.
 L0:
-        If Err.Number = 13 Then
+        If Err.Number = 13 Or Err.Number = 6 Then
             MsgBox("Insert a valid date!", 48)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)

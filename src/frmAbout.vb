@@ -27,6 +27,7 @@ Partial Public Class frmAbout
         ' ShowDialog blocks here until the clock window closes, keeping this window inactive
         ' meanwhile.
         orologio.ShowDialog()
+        orologio.Dispose()
 
     End Sub
 

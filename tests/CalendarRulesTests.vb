@@ -44,6 +44,19 @@ Public Class CalendarRulesTests
         Assert.Equal("FEBRUARY 2024", form.MeA.Text)
     End Sub
 
+    <Fact>
+    Public Sub ThirtiethOfFebruaryInALeapYearIsRefusedWhenALanguageRedrawsTheDate()
+        Dim messages As New List(Of String)
+        Window.Find(form, "29", "2", "2024")
+        form.GGG.Text = "30"
+
+        Dialogs.WithDialogs(Sub() form.mnuDE.PerformClick(), Dialogs.Answer(messages))
+        Dialogs.WithDialogs(Sub() form.mnuEN.PerformClick(), Dialogs.Answer(messages))
+
+        Assert.Equal({"Gib ein gültiges Datum ein!", "Insert a valid date!"}, messages)
+        Assert.Equal("THURSDAY", form.lblGS.Text)
+    End Sub
+
     <Theory>
     <InlineData("1000", "31 MARCH")>
     <InlineData("1582", "15 APRIL")>
