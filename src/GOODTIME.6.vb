@@ -432,7 +432,7 @@ Partial Public Class GOODTIME
             ElseIf MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11 Or _
             MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or _
             MMONTH = 10 Or MMONTH = 12 Or MMONTH = 2 And (YYEAR Mod 100 = 0 And _
-            YYEAR Mod 400 = 0 And YYEAR > 1582 Or YYEAR Mod 100 = 0 And _
+            YYEAR Mod 400 = 0 Or YYEAR Mod 100 = 0 And _
             YYEAR Mod 400 > 0 And YYEAR < 1583 Or YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0) Then
 
                 GG29.Text = CType(GG28.Text, Double) + 1

@@ -252,7 +252,7 @@ Partial Public Class GOODTIME
             ElseIf (MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) Or _
             (MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or _
             MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) Or _
-            (MMONTH = 2 And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0 And YYEAR > 1582) Or _
+            (MMONTH = 2 And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) Or _
             (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0 And YYEAR < 1583) Or (YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0))) Then
                 GG29.Text = GG28.Text + 1
             ElseIf MMONTH = 2 And GG28.Text < 28 Then
