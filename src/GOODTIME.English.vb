@@ -29,8 +29,8 @@ Partial Public Class GOODTIME
         ' rejected.
         lblGP.Text = "The Easter day for the year " + AAA.Text + " is on:"
 
-        ' If a text field does not convert to a number, error 13 sends control to L0.
-        On Error GoTo L0
+        ' If a text field does not convert to a number, error 13 sends control to ErrHandler.
+        On Error GoTo ErrHandler
         YYEAR = AAA.Text
         MMONTH = MMM.Text
         DDAY = GGG.Text
@@ -221,7 +221,7 @@ Partial Public Class GOODTIME
                 GG7.Text = CDbl(GG6.Text) + 1
             End If
 
-            ' In October 1582 GG7 is blank, and CDbl of a blank cell would fail and end at L0 with
+            ' In October 1582 GG7 is blank, and CDbl of a blank cell would fail and end at ErrHandler with
             ' the invalid-date message. These branches keep GG8-GG11 blank instead.
             If DATAAL1DELMESE = PUNTODIRIF Then
                 GG8.Text = " "
@@ -416,9 +416,9 @@ Partial Public Class GOODTIME
             lblSantaPasqua.Text = DayD & " " & MeseD
 
         End If
-' In normal flow control reaches L0 with Err.Number 0, so this block is skipped. Error numbers
+' In normal flow control reaches ErrHandler with Err.Number 0, so this block is skipped. Error numbers
 ' other than 13 and 6 also reach here, with no message.
-L0:
+ErrHandler:
         If Err.Number = 13 Or Err.Number = 6 Then
             MsgBox("Insert a valid date!", 48)
             GGG.SelectionStart = 0

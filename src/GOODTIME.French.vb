@@ -29,8 +29,8 @@ Partial Public Class GOODTIME
         lblGP.Text = "Le jour de Pâques pour l’an " & AAA.Text & " est:"
 
         ' From here the text fields are read as numbers. A failed conversion raises error 13 and
-        ' jumps to L0, skipping the rest.
-        On Error GoTo L0
+        ' jumps to ErrHandler, skipping the rest.
+        On Error GoTo ErrHandler
         YYEAR = AAA.Text
         MMONTH = MMM.Text
         DDAY = GGG.Text
@@ -157,7 +157,7 @@ Partial Public Class GOODTIME
             Else
                 ' The blank test must come before the addition. Text + 1 turns the text into a
                 ' number, and " " does not convert, so it would raise a type mismatch and jump to
-                ' L0.
+                ' ErrHandler.
                 GG2.Text = GG1.Text + 1
             End If
             If DATAAL1DELMESE = PUNTODIRIF Then
@@ -425,7 +425,7 @@ Partial Public Class GOODTIME
         End If
 ' Normal flow also reaches this label, with Err.Number at 0, so nothing is shown. Only a type
 ' mismatch (13) or an overflow (6) brings up the message.
-L0:
+ErrHandler:
         If Err.Number = 13 Or Err.Number = 6 Then
             MsgBox("Tape une date valide!", 48)
             GGG.SelectionStart = 0

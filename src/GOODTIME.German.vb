@@ -30,10 +30,10 @@ Partial Public Class GOODTIME
         mnuLang.Text = "&Sprache"
         lblGP.Text = "Der Ostertag für das Jahr " & AAA.Text & " ist:"
 
-        ' A failed conversion jumps to L0. The normal path also falls through to L0, where
+        ' A failed conversion jumps to ErrHandler. The normal path also falls through to ErrHandler, where
         ' Err.Number is 0, so no message is shown then. Only error 13 (type mismatch, such as
         ' letters in a box) and error 6 (overflow) get the message.
-        On Error GoTo L0
+        On Error GoTo ErrHandler
 
         ' Short conversion limits the year to 32767.
         YYEAR = CType(AAA.Text, Short)
@@ -716,7 +716,7 @@ Partial Public Class GOODTIME
 
         End If
 
-L0:     If Err.Number = 13 Or Err.Number = 6 Then
+ErrHandler:     If Err.Number = 13 Or Err.Number = 6 Then
 
             MsgBox("Gib ein gültiges Datum ein!", MsgBoxStyle.ApplicationModal + MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
