@@ -8,8 +8,6 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
     ''' whose menu item is checked.
     ''' </summary>
     Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
-        ' SiMLN stays True; the Easter captions compare each menu's Checked state against it.
-        Dim SiMLN As Boolean = True
         ' Errors from here on jump to FINE. CShort raises error 13 for empty or non-numeric text
         ' and error 6 for a number past the Short range, which FINE reports. Decimal text is
         ' rounded, so a day typed as 3.6 becomes 4.
@@ -681,23 +679,23 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
                 MeseD = "ABRIL"
             End If
             'FINE giorno e mese di Pasqua
-            If mnuEN.Checked = SiMLN Then
+            If mnuEN.Checked Then
                 lblGP.Text = "The Easter day for the year " & AAA.Text & " is on:"
                 lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
-            ElseIf mnuIT.Checked = SiMLN Then
+            ElseIf mnuIT.Checked Then
                 lblGP.Text = "Il giorno di Pasqua per l'anno " & AAA.Text & " è il"
                 lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
-            ElseIf mnuDE.Checked = SiMLN Then
+            ElseIf mnuDE.Checked Then
                 lblGP.Text = "Der Ostertag für das Jahr " & AAA.Text & " ist:"
                 lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
-            ElseIf mnuES.Checked = SiMLN Then
+            ElseIf mnuES.Checked Then
                 lblGP.Text = "El día de Pascua por el año " & AAA.Text & " es el:"
                 lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
             Else
-                If mnuFR.Checked = SiMLN Then
+                If mnuFR.Checked Then
                     lblGP.Text = "Le jour de Pâques pour l’an " & AAA.Text & " est:"
                     lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
-                ElseIf mnuPO.Checked = SiMLN Then
+                ElseIf mnuPO.Checked Then
                     lblGP.Text = "O dia da Páscoa para o ano " & AAA.Text & " é o:"
                     lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
                 End If

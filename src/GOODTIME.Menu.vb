@@ -23,13 +23,10 @@ Partial Public Class GOODTIME
 	''' its default size and location.
 	''' </summary>
 	Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
-		' valt is always True here, so each test below only checks whether that menu item is
-		' checked.
-		Dim valt As Boolean = True
 		Dim frm As New frmAbout, lbl As New Label
 
 		' Space(1) joins the sentences with a single space.
-		If mnuEN.Checked = valt Then
+		If mnuEN.Checked Then
 			lbl.Text = "GoodTime! is a freeware software that calculates the date of the Holy Easter from the year 1 to the year 9999" & _
 			"." & Space(1) & "GoodTime! is also a perpetual calendar that can find the week " & _
 			"day and the month of a date between 1 and 9999." & Space(1) & "GoodTime! calculates the date and days of Easter according to the Julian Calendar until the 4th of October 1582. It uses the Gregorian Calendar for the dates following the 15th of October 1582. GoodTime! is a freeware software, therefore it can be used and given for free " & _
@@ -40,7 +37,7 @@ Partial Public Class GOODTIME
 			lbl.Size = New Drawing.Size(280, 184)
 			lbl.Location = New Drawing.Point(88, 16)
 
-		ElseIf mnuIT.Checked = valt Then
+		ElseIf mnuIT.Checked Then
 			lbl.Text = "GoodTime! è un programma freeware che consente di calcolare la " & _
 			"data della Santa Pasqua dall'anno 1 all'anno 9999." & Space(1) & "GoodTime! è " & _
 			"anche un calendario perpetuo che trova il giorno della settimana ed il calendario " & _
@@ -52,7 +49,7 @@ Partial Public Class GOODTIME
 			lbl.Size = New Drawing.Size(280, 184)
 			lbl.Location = New Drawing.Point(88, 16)
 
-		ElseIf mnuDE.Checked = valt Then
+		ElseIf mnuDE.Checked Then
 			lbl.Text = "GoodTime! ist ein freeware Programm, das gestattet, das Datum vom Heiligen Osterfest vom Jahre 1 bis zum Jahre 9999 zu berechnen." & _
 			Space(1) & "GoodTime! ist auch ein verewigter Kalender, der den Wochentag und den Monatskalender mit einem Datum inbegriffen zwischen " & _
 			"1 und 9999 findet." & Space(1) & "GoodTime! kalkuliert die Daten und die Ostertage gemäß dem Julianischen Kalender bis zum 4. " & _
@@ -61,7 +58,7 @@ Partial Public Class GOODTIME
 			lbl.Size = New Drawing.Size(280, 184)
 			lbl.Location = New Drawing.Point(88, 16)
 
-		ElseIf mnuES.Checked = valt Then
+		ElseIf mnuES.Checked Then
 			lbl.Text = "¡GoodTime! es un programa freeware que permite calcular la " & _
 			"fecha del Santa Pascua del año 1 al año 9999." & Space(1) & "¡GoodTime! " & _
 			"también es un calendario perpetuo que encuentra el día de la semana y el " & _
@@ -74,7 +71,7 @@ Partial Public Class GOODTIME
 			lbl.Size = New Drawing.Size(280, 184)
 			lbl.Location = New Drawing.Point(88, 16)
 
-		ElseIf mnuFR.Checked = valt Then
+		ElseIf mnuFR.Checked Then
 			lbl.Text = "GoodTime! Est un programme gratuit qui permet de calculer la" & _
 			" date de Pâques depuis l'année 1 jusqu'à l'année 9999. GoodTime! est aussi " & _
 			"un calendrier perpétuel qui trouve le jour de la semaine et le calendrier  " & _
@@ -86,7 +83,7 @@ Partial Public Class GOODTIME
 			lbl.Size = New Drawing.Size(280, 184)
 			lbl.Location = New Drawing.Point(88, 16)
 
-		ElseIf mnuPO.Checked = valt Then
+		ElseIf mnuPO.Checked Then
 			lbl.Text = "GoodTime! é um programa freeware que consente de cálcular a data da Santa Páscoa desde o ano 1 até ao 9999." & _
 			"GoodTime! é também um calendário que encontra o dia da semana e " & _
 			"o calendário mensal de uma data compreendida entre 1 e 9999." & Space(1) & _
