@@ -651,7 +651,7 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
             ' MD is 3 while LD is at most 3, and 4 from LD 4 on. DayD is LD + 28 in March and LD -
             ' 3 in April. For 2000, LD is 26, which gives MD 4 and DayD 23: 23 April.
             MD = 3 + ((LD + 40) \ 44)
-            DayD = CShort(LD + 28 - (31 * (MD \ 4)))
+            DayD = LD + 28 - (31 * (MD \ 4))
             ' MD is only ever 3 or 4, so each language needs just two month names here.
             If MD < 4 And mnuIT.Checked = True Then
                 MeseD = "MARZO"
@@ -681,23 +681,23 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
             'FINE giorno e mese di Pasqua
             If mnuEN.Checked Then
                 lblGP.Text = "The Easter day for the year " & AAA.Text & " is on:"
-                lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
+                lblSantaPasqua.Text = DayD & " " & MeseD
             ElseIf mnuIT.Checked Then
                 lblGP.Text = "Il giorno di Pasqua per l'anno " & AAA.Text & " è il"
-                lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
+                lblSantaPasqua.Text = DayD & " " & MeseD
             ElseIf mnuDE.Checked Then
                 lblGP.Text = "Der Ostertag für das Jahr " & AAA.Text & " ist:"
-                lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
+                lblSantaPasqua.Text = DayD & " " & MeseD
             ElseIf mnuES.Checked Then
                 lblGP.Text = "El día de Pascua por el año " & AAA.Text & " es el:"
-                lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
+                lblSantaPasqua.Text = DayD & " " & MeseD
             Else
                 If mnuFR.Checked Then
                     lblGP.Text = "Le jour de Pâques pour l’an " & AAA.Text & " est:"
-                    lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
+                    lblSantaPasqua.Text = DayD & " " & MeseD
                 ElseIf mnuPO.Checked Then
                     lblGP.Text = "O dia da Páscoa para o ano " & AAA.Text & " é o:"
-                    lblSantaPasqua.Text = CShort(DayD) & " " & MeseD
+                    lblSantaPasqua.Text = DayD & " " & MeseD
                 End If
             End If
         End If

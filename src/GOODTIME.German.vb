@@ -712,7 +712,7 @@ Partial Public Class GOODTIME
             End If
 
             lblGP.Text = "Der Ostertag für das Jahr " & AAA.Text & " ist:"
-            lblSantaPasqua.Text = CInt(DayD) & " " & MeseD
+            lblSantaPasqua.Text = DayD & " " & MeseD
 
         End If
 
