@@ -36,7 +36,7 @@ Partial Public Class GOODTIME
         DDAY = GGG.Text
         ' Month must be 1-12, and the day must be at least 1 and within the month's length.
         If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or ((MMONTH = 2) And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29)) Or ((MMONTH = 2) And (YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0) And DDAY > 28) Or ((MMONTH = 2) And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28)) Or ((MMONTH = 2) And DDAY > 29) Then
-            MsgBox("Insert a valid date!", 48)
+            MsgBox("Insert a valid date!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -104,7 +104,7 @@ Partial Public Class GOODTIME
             If (YYEAR * 10000 + MMONTH * 100 + DDAY) < LIMITE1 Then
                 RISULT = RISPARZ1
             ElseIf (YYEAR * 10000 + MMONTH * 100 + DDAY) < LIMITE2 Then
-                MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", 48)
+                MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -146,7 +146,7 @@ Partial Public Class GOODTIME
             If DATAAL1DELMESE < LIMITE1 Then
                 RISULTX = RISPARZ1X
             ElseIf DATAAL1DELMESE < LIMITE2 Then
-                MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", 48)
+                MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -420,7 +420,7 @@ Partial Public Class GOODTIME
 ' other than 13 and 6 also reach here, with no message.
 ErrHandler:
         If Err.Number = 13 Or Err.Number = 6 Then
-            MsgBox("Insert a valid date!", 48)
+            MsgBox("Insert a valid date!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()

@@ -21,37 +21,37 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
         ' the rule must go into every copy. February allows day 29 only when the year divides by
         ' 400, or by 4 but not by 100, or is a century year before 1583 (Julian).
         If mnuIT.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
-            MsgBox("Devi inserire una data valida!", 48)
+            MsgBox("Devi inserire una data valida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
         ElseIf mnuEN.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
-            MsgBox("Insert a valid date!", 48)
+            MsgBox("Insert a valid date!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
         ElseIf mnuDE.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
-            MsgBox("Gib ein gültiges Datum ein!", 48)
+            MsgBox("Gib ein gültiges Datum ein!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
         ElseIf mnuES.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
-            MsgBox("Insertas una fecha válida.", 48)
+            MsgBox("Insertas una fecha válida.", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
         ElseIf mnuFR.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
-            MsgBox("Tape une date valide!", 48)
+            MsgBox("Tape une date valide!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
             On Error GoTo FINE
         ElseIf mnuPO.Checked = True And (YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And DDAY > 29)) Then
-            MsgBox("Insere uma data válida!", 48)
+            MsgBox("Insere uma data válida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -120,37 +120,37 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
             If YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE1 Then
                 RISULT = RISPARZ1
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuIT.Checked = True Then
-                MsgBox("A causa della riforma Gregoriana del calendario, sono inesistenti i giorni successivi al 04/10/1582 e antecedenti al 15/10/1582. Inserisci un'altra data!", 48)
+                MsgBox("A causa della riforma Gregoriana del calendario, sono inesistenti i giorni successivi al 04/10/1582 e antecedenti al 15/10/1582. Inserisci un'altra data!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
                 Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuEN.Checked = True Then
-                MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", 48)
+                MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
                 Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuDE.Checked = True Then
-                MsgBox("Wegen der Gregorianischen Reform des Kalenders, existieren nicht die Tage, die nach dem Datum 04/10/1582 folgen und diejenigen, die vor dem Datum 15/10/1582 sind. Gib ein anderes Datum ein!", 48)
+                MsgBox("Wegen der Gregorianischen Reform des Kalenders, existieren nicht die Tage, die nach dem Datum 04/10/1582 folgen und diejenigen, die vor dem Datum 15/10/1582 sind. Gib ein anderes Datum ein!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
                 Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuES.Checked = True Then
-                MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", 48)
+                MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
                 Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuFR.Checked = True Then
-                MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", 48)
+                MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
                 Exit Sub
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 And mnuPO.Checked = True Then
-                MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", 48)
+                MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -267,32 +267,32 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
             If DATAAL1DELMESE < LIMITE1 Then
                 RISULTX = RISPARZ1X
             ElseIf DATAAL1DELMESE < LIMITE2 And mnuIT.Checked = True Then
-                MsgBox("A causa della riforma Gregoriana del calendario, sono inesistenti i giorni successivi al 04/10/1582 e antecedenti al 15/10/1582. Inserisci un'altra data!", 48)
+                MsgBox("A causa della riforma Gregoriana del calendario, sono inesistenti i giorni successivi al 04/10/1582 e antecedenti al 15/10/1582. Inserisci un'altra data!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
             ElseIf DATAAL1DELMESE < LIMITE2 And mnuEN.Checked = True Then
-                MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", 48)
+                MsgBox("Because of the Gregorian reform of the calendar, the days between 04/10/1582 and 15/10/1582 do not exist. Insert another date!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
             ElseIf DATAAL1DELMESE < LIMITE2 And mnuDE.Checked = True Then
-                MsgBox("Wegen der Gregorianischen Reform des Kalenders, existieren nicht die Tage, die nach dem Datum 04/10/1582 folgen und diejenigen, die vor dem Datum 15/10/1582 sind. Gib ein anderes Datum ein!", 48)
+                MsgBox("Wegen der Gregorianischen Reform des Kalenders, existieren nicht die Tage, die nach dem Datum 04/10/1582 folgen und diejenigen, die vor dem Datum 15/10/1582 sind. Gib ein anderes Datum ein!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
             ElseIf DATAAL1DELMESE < LIMITE2 And mnuES.Checked = True Then
-                MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", 48)
+                MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
             ElseIf DATAAL1DELMESE < LIMITE2 And mnuFR.Checked = True Then
-                MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", 48)
+                MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
             ElseIf DATAAL1DELMESE < LIMITE2 And mnuPO.Checked = True Then
-                MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", 48)
+                MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -715,7 +715,7 @@ Partial Public Class GOODTIME : Inherits System.Windows.Forms.Form
 ' and a selection reset here; any other number matches no branch.
 FINE:
         If (Err.Number = 13 Or Err.Number = 6) And mnuIT.Checked = True Then
-            MsgBox("Inserisci una data valida!", 48)
+            MsgBox("Inserisci una data valida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -725,7 +725,7 @@ FINE:
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
         ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuEN.Checked = True Then
-            MsgBox("Insert a valid date!", 48)
+            MsgBox("Insert a valid date!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -735,7 +735,7 @@ FINE:
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
         ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuDE.Checked = True Then
-            MsgBox("Gib ein gültiges Datum ein!", 48)
+            MsgBox("Gib ein gültiges Datum ein!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -745,7 +745,7 @@ FINE:
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
         ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuES.Checked = True Then
-            MsgBox("¡Inserte una fecha válida!", 48)
+            MsgBox("¡Inserte una fecha válida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -755,7 +755,7 @@ FINE:
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
         ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuFR.Checked = True Then
-            MsgBox("Tape une date valide!", 48)
+            MsgBox("Tape une date valide!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -765,7 +765,7 @@ FINE:
             AAA.SelectionLength = Len(AAA.Text)
             Exit Sub
         ElseIf (Err.Number = 13 Or Err.Number = 6) And mnuPO.Checked = True Then
-            MsgBox("Insere uma data válida!", 48)
+            MsgBox("Insere uma data válida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()

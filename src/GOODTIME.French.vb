@@ -43,7 +43,7 @@ Partial Public Class GOODTIME
             (MMONTH = 2 And YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0 And DDAY > 29) Or _
             (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or _
             (MMONTH = 2 And YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0 And YYEAR > 1582 And DDAY > 28)) Then
-            MsgBox("Tape une date valide!", 48)
+            MsgBox("Tape une date valide!", MsgBoxStyle.Exclamation)
             ' Selecting the day text lets the user type straight over it.
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
@@ -98,7 +98,7 @@ Partial Public Class GOODTIME
             If YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE1 Then
                 RISULT = RISPARZ1
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 Then
-                MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", 48)
+                MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -130,7 +130,7 @@ Partial Public Class GOODTIME
             If DATAAL1DELMESE < LIMITE1 Then
                 RISULTX = RISPARZ1X
             ElseIf DATAAL1DELMESE < LIMITE2 Then
-                MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", 48)
+                MsgBox("Du fait de la réforme grégorienne du calendrier, les jours qui suivent le 04/10/1582 et n'existent pas de même que ceux qui précèdent le 15/10/1582. Tape une autre date!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -427,7 +427,7 @@ Partial Public Class GOODTIME
 ' mismatch (13) or an overflow (6) brings up the message.
 ErrHandler:
         If Err.Number = 13 Or Err.Number = 6 Then
-            MsgBox("Tape une date valide!", 48)
+            MsgBox("Tape une date valide!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()

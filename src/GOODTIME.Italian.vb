@@ -48,7 +48,7 @@ Partial Public Class GOODTIME
          Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or _
          (MMONTH = 2 And ((YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28)) Or _
          (MMONTH = 2 And DDAY > 29) Then
-            MsgBox("Inserisci una data valida!", 48)
+            MsgBox("Inserisci una data valida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -102,7 +102,7 @@ Partial Public Class GOODTIME
             If YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE1 Then
                 RISULT = RISPARZ1
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 Then
-                MsgBox("A causa della riforma Gregoriana del calendario, sono inesistenti i giorni successivi al 04/10/1582 e antecedenti al 15/10/1582. Inserisci un'altra data!", 48)
+                MsgBox("A causa della riforma Gregoriana del calendario, sono inesistenti i giorni successivi al 04/10/1582 e antecedenti al 15/10/1582. Inserisci un'altra data!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -138,7 +138,7 @@ Partial Public Class GOODTIME
             If DATAAL1DELMESE < LIMITE1 Then
                 RISULTX = RISPARZ1X
             ElseIf DATAAL1DELMESE < LIMITE2 Then
-                MsgBox("A causa della riforma Gregoriana del calendario, sono inesistenti i giorni successivi al 04/10/1582 e antecedenti al 15/10/1582. Inserisci un'altra data!", 48)
+                MsgBox("A causa della riforma Gregoriana del calendario, sono inesistenti i giorni successivi al 04/10/1582 e antecedenti al 15/10/1582. Inserisci un'altra data!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -444,7 +444,7 @@ FINE:
         ' from non-numeric text, and 6, an overflow, show the message and select all three fields.
         ' Any other error ends the handler without a message.
         If Err.Number = 13 Or Err.Number = 6 Then
-            MsgBox("Inserisci una data valida!", 48)
+            MsgBox("Inserisci una data valida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()

@@ -37,7 +37,7 @@ Partial Public Class GOODTIME
         DDAY = CShort(GGG.Text)
 
         If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And DDAY > 29) Then
-            MsgBox("Insere uma data válida!", 48)
+            MsgBox("Insere uma data válida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -109,7 +109,7 @@ Partial Public Class GOODTIME
         If (YYEAR * 10000 + MMONTH * 100 + DDAY) < LIMITE1 Then
             RISULT = RISPARZ1
         ElseIf (YYEAR * 10000 + MMONTH * 100 + DDAY) < LIMITE2 Then
-            MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", 48)
+            MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -156,7 +156,7 @@ Partial Public Class GOODTIME
         If (DATAAL1DELMESE < LIMITE1) Then
             RISULTX = RISPARZ1X
         ElseIf (DATAAL1DELMESE < LIMITE2) Then
-            MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", 48)
+            MsgBox("Por causa da reforma Gregoriana, não esistem os dias sucessivos ao 4/10/1582 e antecedentes ao 15/10/1582. Insere outra data!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -419,7 +419,7 @@ Partial Public Class GOODTIME
 ' shown.
 ErrHandler:  'Error has occurred.
         If Err.Number = 13 Or Err.Number = 6 Then
-            MsgBox("Insere uma data válida!", 48)
+            MsgBox("Insere uma data válida!", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()

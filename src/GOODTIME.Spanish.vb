@@ -30,7 +30,7 @@ Partial Public Class GOODTIME
         ' limit follows the 4/100/400 rule from 1583 on, and the Julian every-fourth-year rule
         ' before.
         If YYEAR < 1 Or YYEAR > 9999 Or MMONTH < 1 Or DDAY < 1 Or MMONTH > 12 Or ((MMONTH = 1 Or MMONTH = 3 Or MMONTH = 5 Or MMONTH = 7 Or MMONTH = 8 Or MMONTH = 10 Or MMONTH = 12) And DDAY > 31) Or ((MMONTH = 4 Or MMONTH = 6 Or MMONTH = 9 Or MMONTH = 11) And DDAY > 30) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 = 0) And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 = 0 And DDAY > 29) Or (MMONTH = 2 And YYEAR Mod 100 > 0 And YYEAR Mod 4 > 0 And DDAY > 28) Or (MMONTH = 2 And (YYEAR Mod 100 = 0 And YYEAR Mod 400 > 0) And YYEAR > 1582 And DDAY > 28) Or (MMONTH = 2 And DDAY > 29) Then
-            MsgBox("Insertas una fecha válida.", 48)
+            MsgBox("Insertas una fecha válida.", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
@@ -99,7 +99,7 @@ Partial Public Class GOODTIME
             If YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE1 Then
                 RISULT = RISPARZ1
             ElseIf YYEAR * 10000 + MMONTH * 100 + DDAY < LIMITE2 Then
-                MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", 48)
+                MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -136,7 +136,7 @@ Partial Public Class GOODTIME
             If DATAAL1DELMESE < LIMITE1 Then
                 RISULTX = RISPARZ1X
             ElseIf DATAAL1DELMESE < LIMITE2 Then
-                MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", 48)
+                MsgBox("¡A causa de la reforma Gregoriana del calendario, son inexistentes los días siguientes del 04/10/1582 y antecedentes al 15/10/1582. - Insertas una otra fecha!", MsgBoxStyle.Exclamation)
                 GGG.SelectionStart = 0
                 GGG.SelectionLength = Len(GGG.Text)
                 GGG.Focus()
@@ -377,7 +377,7 @@ Partial Public Class GOODTIME
 ' only after a text-to-number conversion has failed.
 ErrHandler:
         If Err.Number = 13 Or Err.Number = 6 Then
-            MsgBox("Insertas una fecha válida.", 48)
+            MsgBox("Insertas una fecha válida.", MsgBoxStyle.Exclamation)
             GGG.SelectionStart = 0
             GGG.SelectionLength = Len(GGG.Text)
             GGG.Focus()
