@@ -1,10 +1,6 @@
 Partial Public Class GOODTIME
     Inherits System.Windows.Forms.Form
 
-#Region " Designer "
-
-#End Region
-
 #Region " Global "
     Public Sub New()
         MyBase.New()
@@ -30,8 +26,6 @@ Partial Public Class GOODTIME
         ' The base call runs on both paths so the form always releases its own resources.
         MyBase.Dispose(disposing)
     End Sub
-
-    'Required by the Windows Form Designer
 
 #End Region
 

@@ -3,10 +3,6 @@ Option Strict On
 Partial Public Class GOODTIME
 	Inherits System.Windows.Forms.Form
 
-#Region " Windows Form Designer generated code "
-
-#End Region
-
 	''' <summary>
 	''' End stops the whole process at once, so FormClosing and FormClosed handlers and pending
 	''' Finally blocks do not run on this path.
