@@ -17,7 +17,7 @@ Partial Class frmAbout
 
     Friend WithEvents LinkEmail As System.Windows.Forms.LinkLabel
     Friend WithEvents btnAboutOK As System.Windows.Forms.Button
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnClock As System.Windows.Forms.Button
     Friend WithEvents lblLink As System.Windows.Forms.LinkLabel
     Friend WithEvents LabelDM As System.Windows.Forms.Label
 
@@ -26,7 +26,7 @@ Partial Class frmAbout
         Me.LabelDM = New System.Windows.Forms.Label()
         Me.lblLink = New System.Windows.Forms.LinkLabel()
         Me.LinkEmail = New System.Windows.Forms.LinkLabel()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnClock = New System.Windows.Forms.Button()
         Me.btnAboutOK = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
@@ -57,13 +57,13 @@ Partial Class frmAbout
         Me.LinkEmail.TabStop = True
         Me.LinkEmail.Text = "info@sitehost.example"
         '
-        'Button1
+        'btnClock
         '
-        Me.Button1.Location = New System.Drawing.Point(88, 256)
-        Me.Button1.Name = "Button1"
-        Me.Button1.Size = New System.Drawing.Size(88, 24)
-        Me.Button1.TabIndex = 3
-        Me.Button1.Text = "Clock..."
+        Me.btnClock.Location = New System.Drawing.Point(88, 256)
+        Me.btnClock.Name = "btnClock"
+        Me.btnClock.Size = New System.Drawing.Size(88, 24)
+        Me.btnClock.TabIndex = 3
+        Me.btnClock.Text = "Clock..."
         '
         'btnAboutOK
         '
@@ -78,7 +78,7 @@ Partial Class frmAbout
         Me.AcceptButton = Me.btnAboutOK
         Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
         Me.ClientSize = New System.Drawing.Size(376, 292)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnAboutOK, Me.Button1, Me.LinkEmail, Me.lblLink, Me.LabelDM})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnAboutOK, Me.btnClock, Me.LinkEmail, Me.lblLink, Me.LabelDM})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False

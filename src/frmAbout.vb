@@ -22,8 +22,8 @@ Partial Public Class frmAbout
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim orologio As New Form1
+    Private Sub btnClock_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClock.Click
+        Dim orologio As New frmClock
         ' ShowDialog blocks here until the clock window closes, keeping this window inactive
         ' meanwhile.
         orologio.ShowDialog()

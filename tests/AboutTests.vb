@@ -26,13 +26,13 @@ Public Class AboutTests
 
     <Fact>
     Public Sub ClockButtonOpensTheClockWindow()
-        Dim clock As Form1 = Nothing
+        Dim clock As frmClock = Nothing
         Dim parts As New List(Of Control)
 
         Dialogs.WithDialogs(Sub() form.mnuAbout.PerformClick(),
-                            Sub(about) DirectCast(about, frmAbout).Button1.PerformClick(),
+                            Sub(about) DirectCast(about, frmAbout).btnClock.PerformClick(),
                             Sub(shown)
-                                clock = DirectCast(shown, Form1)
+                                clock = DirectCast(shown, frmClock)
                                 parts.AddRange(shown.Controls.Cast(Of Control))
                             End Sub)
 

@@ -1,4 +1,4 @@
-Partial Public Class Form1
+Partial Public Class frmClock
     Inherits System.Windows.Forms.Form
 
     'This call is required by the Windows Form Designer.
