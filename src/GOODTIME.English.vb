@@ -221,8 +221,8 @@ Partial Public Class GOODTIME
                 GG7.Text = CDbl(GG6.Text) + 1
             End If
 
-            ' In October 1582 GG7 is blank, and CDbl of a blank cell would fail and end at ErrHandler with
-            ' the invalid-date message. These branches keep GG8-GG11 blank instead.
+            ' In October 1582 GG7 is blank, and CDbl of a blank cell would fail and end at
+            ' ErrHandler with the invalid-date message. These branches keep GG8-GG11 blank instead.
             If DATAAL1DELMESE = PUNTODIRIF Then
                 GG8.Text = " "
             Else
@@ -416,8 +416,8 @@ Partial Public Class GOODTIME
             lblSantaPasqua.Text = DayD & " " & MeseD
 
         End If
-' In normal flow control reaches ErrHandler with Err.Number 0, so this block is skipped. Error numbers
-' other than 13 and 6 also reach here, with no message.
+' In normal flow control reaches ErrHandler with Err.Number 0, so this block is skipped. Error
+' numbers other than 13 and 6 also reach here, with no message.
 ErrHandler:
         If Err.Number = 13 Or Err.Number = 6 Then
             MsgBox("Insert a valid date!", MsgBoxStyle.Exclamation)

@@ -30,9 +30,9 @@ Partial Public Class GOODTIME
         mnuLang.Text = "&Sprache"
         lblGP.Text = "Der Ostertag für das Jahr " & AAA.Text & " ist:"
 
-        ' A failed conversion jumps to ErrHandler. The normal path also falls through to ErrHandler, where
-        ' Err.Number is 0, so no message is shown then. Only error 13 (type mismatch, such as
-        ' letters in a box) and error 6 (overflow) get the message.
+        ' A failed conversion jumps to ErrHandler. The normal path also falls through to
+        ' ErrHandler, where Err.Number is 0, so no message is shown then. Only error 13 (type
+        ' mismatch, such as letters in a box) and error 6 (overflow) get the message.
         On Error GoTo ErrHandler
 
         ' Short conversion limits the year to 32767.
